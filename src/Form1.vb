@@ -575,7 +575,7 @@ weapon(15, 0) = ""
     ''' repaint. X and Y are the top-left corner of the rotated result, not its centre.
     ''' </summary>
     Private Sub DrawTransparent(ByVal ForeG As String, ByVal BackG As PictureBox, ByVal X As Integer, ByVal Y As Integer, ByVal R As Integer, ByVal cR As Integer, ByVal cG As Integer, ByVal cB As Integer, ByVal scale_factor As Single) 'This routine draws the bodyparts rotated and with optional colors. If coloured pants,shirt and skin color then draws the pant and shirt colour and pants, shirt and skin colour if pictures were coloured
-        Dim B As New Bitmap(ForeG)
+        Dim B As New Bitmap(New MemoryStream(File.ReadAllBytes(ForeG)))
         ' A bitmap of 1 by 1 pixels draws nothing at all.
         If B.Height > 1 Or B.Width > 1 Then
             ' Lime is made transparent before any colour is changed, because after the passes
