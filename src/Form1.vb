@@ -63,21 +63,21 @@ Public Class Form1
         ' deleting BACKUP makes the next start snapshot whatever Textures holds then. With
         ' fRecursive False only files directly in Textures are copied, so BACKUP is not copied
         ' into itself.
-        If Not Directory.Exists(SolFolder & "Textures\BACKUP") Then
-            Directory.CreateDirectory(SolFolder & "Textures\BACKUP")
-            RecursiveCopyFiles(SolFolder & "Textures\", SolFolder & "Textures\BACKUP", False, False)
+        If Not Directory.Exists(SolFolder & "textures\BACKUP") Then
+            Directory.CreateDirectory(SolFolder & "textures\BACKUP")
+            RecursiveCopyFiles(SolFolder & "textures\", SolFolder & "textures\BACKUP", False, False)
         End If
         ' Every CUSTOM folder is made here because ClearFolder calls Directory.GetFiles, which
         ' throws for a missing folder. CreateDirectory makes the parents too, so "Team2" exists
         ' through its "ranny" child, and modFolder exists for PopulateTheLists.
         If Not Directory.Exists(modFolder & "CUSTOM\gostek-gfx\Team2\ranny") Then Directory.CreateDirectory(modFolder & "CUSTOM\gostek-gfx\Team2\ranny")
         If Not Directory.Exists(modFolder & "CUSTOM\gostek-gfx\ranny") Then Directory.CreateDirectory(modFolder & "CUSTOM\gostek-gfx\ranny")
-        If Not Directory.Exists(modFolder & "CUSTOM\Textures\Edges") Then Directory.CreateDirectory(modFolder & "CUSTOM\Textures\Edges")
-        If Not Directory.Exists(modFolder & "CUSTOM\Textures\Objects") Then Directory.CreateDirectory(modFolder & "CUSTOM\Textures\Objects")
-        If Not Directory.Exists(modFolder & "CUSTOM\Weapons-gfx") Then Directory.CreateDirectory(modFolder & "CUSTOM\Weapons-gfx")
-        If Not Directory.Exists(modFolder & "CUSTOM\Sfx\modules") Then Directory.CreateDirectory(modFolder & "CUSTOM\Sfx\Modules")
+        If Not Directory.Exists(modFolder & "CUSTOM\textures\edges") Then Directory.CreateDirectory(modFolder & "CUSTOM\textures\edges")
+        If Not Directory.Exists(modFolder & "CUSTOM\textures\objects") Then Directory.CreateDirectory(modFolder & "CUSTOM\textures\objects")
+        If Not Directory.Exists(modFolder & "CUSTOM\weapons-gfx") Then Directory.CreateDirectory(modFolder & "CUSTOM\weapons-gfx")
+        If Not Directory.Exists(modFolder & "CUSTOM\sfx\modules") Then Directory.CreateDirectory(modFolder & "CUSTOM\sfx\modules")
         If Not Directory.Exists(modFolder & "CUSTOM\txt") Then Directory.CreateDirectory(modFolder & "CUSTOM\txt")
-        If Not Directory.Exists(modFolder & "CUSTOM\Interface-gfx\Guns") Then Directory.CreateDirectory(modFolder & "CUSTOM\Interface-gfx\Guns")
+        If Not Directory.Exists(modFolder & "CUSTOM\interface-gfx\guns") Then Directory.CreateDirectory(modFolder & "CUSTOM\interface-gfx\guns")
         If Not Directory.Exists(modFolder & "CUSTOM\sparks-gfx\explosion") Then Directory.CreateDirectory(modFolder & "CUSTOM\sparks-gfx\explosion")
         If Not Directory.Exists(modFolder & "CUSTOM\sparks-gfx\flames") Then Directory.CreateDirectory(modFolder & "CUSTOM\sparks-gfx\flames")
 
@@ -263,28 +263,27 @@ weapon(15, 0) = ""
         Dim dirs As String() = System.IO.Directory.GetDirectories(modFolder)
 
         For Each d In dirs
-            ' GetDirectories returns full paths that start with modFolder, so removing that many
-            ' characters leaves the folder name. This needs modFolder to end with a backslash.
+            ' GetDirectories returns full paths, and Path.GetFileName leaves the folder name.
             ' CUSTOM is left out because it is the folder the picks are copied into.
-            If Directory.Exists(modFolder & d.Remove(0, modFolder.Length) & "\Gostek-gfx\") Then 'it's a gosteks folder, add all of them except the custom folder
-                If d.Remove(0, modFolder.Length) <> "CUSTOM" Then
-                    AlphaList.Items.Add(d.Remove(0, modFolder.Length))
-                    BravoList.Items.Add(d.Remove(0, modFolder.Length))
+            If Directory.Exists(modFolder & Path.GetFileName(d) & "\gostek-gfx\") Then 'it's a gosteks folder, add all of them except the custom folder
+                If Path.GetFileName(d) <> "CUSTOM" Then
+                    AlphaList.Items.Add(Path.GetFileName(d))
+                    BravoList.Items.Add(Path.GetFileName(d))
                 End If
             End If
-            If Directory.Exists(modFolder & d.Remove(0, modFolder.Length) & "\Textures\") Then 'it's a textures folder, add all of them except the custom folder
-                If d.Remove(0, modFolder.Length) <> "CUSTOM" Then
-                    TextureList.Items.Add(d.Remove(0, modFolder.Length))
+            If Directory.Exists(modFolder & Path.GetFileName(d) & "\textures\") Then 'it's a textures folder, add all of them except the custom folder
+                If Path.GetFileName(d) <> "CUSTOM" Then
+                    TextureList.Items.Add(Path.GetFileName(d))
                 End If
             End If
-            If Directory.Exists(modFolder & d.Remove(0, modFolder.Length) & "\weapons-gfx\") Then  'it's a weapons folder, add all of them except the custom folder
-                If d.Remove(0, modFolder.Length) <> "CUSTOM" Then
-                    WeaponList.Items.Add(d.Remove(0, modFolder.Length))
+            If Directory.Exists(modFolder & Path.GetFileName(d) & "\weapons-gfx\") Then  'it's a weapons folder, add all of them except the custom folder
+                If Path.GetFileName(d) <> "CUSTOM" Then
+                    WeaponList.Items.Add(Path.GetFileName(d))
                 End If
             End If
-            If Directory.Exists(modFolder & d.Remove(0, modFolder.Length) & "\sfx\") Then  'it's a sfx folder, add all of them except the custom folder
-                If d.Remove(0, modFolder.Length) <> "CUSTOM" Then
-                    SoundList.Items.Add(d.Remove(0, modFolder.Length))
+            If Directory.Exists(modFolder & Path.GetFileName(d) & "\sfx\") Then  'it's a sfx folder, add all of them except the custom folder
+                If Path.GetFileName(d) <> "CUSTOM" Then
+                    SoundList.Items.Add(Path.GetFileName(d))
                 End If
             End If
 
@@ -827,7 +826,7 @@ weapon(15, 0) = ""
             Dim intFolder As Integer
             For intFolder = 0 To arrFolders.GetUpperBound(0)
                 Dim startIndex As Integer = _
-                    arrFolders(intFolder).LastIndexOf("\")
+                    arrFolders(intFolder).LastIndexOf(System.IO.Path.DirectorySeparatorChar)
                 Dim fName As String = _
                     arrFolders(intFolder).Substring( _
                         startIndex + 1, _
@@ -848,7 +847,7 @@ weapon(15, 0) = ""
         Dim intFile As Integer
         For intFile = 0 To arrFiles.GetUpperBound(0)
             Dim startIndex As Integer = _
-                arrFiles(intFile).LastIndexOf("\")
+                arrFiles(intFile).LastIndexOf(System.IO.Path.DirectorySeparatorChar)
             Dim fName As String = arrFiles(intFile). _
                 Substring(startIndex + 1, _
                 arrFiles(intFile).Length - _

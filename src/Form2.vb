@@ -8,9 +8,8 @@ Public Class Form2
         ModList.Items.Clear()
         folders = System.IO.Directory.GetDirectories(modFolderString)
         For Each stringname As String In folders
-            ' Cutting modFolder's length off the front leaves only the subfolder name, e.g.
-            ' "C:\mods\" plus "ctf" gives "ctf".
-            ModList.Items.Add(stringname.Remove(0, modFolderString.Length))
+            ' Path.GetFileName leaves only the subfolder name, e.g. "C:\mods\ctf" gives "ctf".
+            ModList.Items.Add(Path.GetFileName(stringname))
         Next
         If ModList.Items.Count > 0 Then
             ModList.SelectedIndex = 0

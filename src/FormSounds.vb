@@ -22,7 +22,7 @@ Public Class FormSounds
             If SoundFile.EndsWith(".wav") Then
                 ' Only the file name is listed; BtnPlay prepends sfxfolder again, so
                 ' PopulateTheList must run first.
-                SoundList.Items.Add(SoundFile.Remove(0, sfxfolder.Length))
+                SoundList.Items.Add(IO.Path.GetFileName(SoundFile))
             End If
         Next SoundFile
 

@@ -26,7 +26,7 @@ Public Class FormTaunt
             ' Only the file name is listed, with its .txt kept, because loading and saving rebuild
             ' the path by appending it to the Profiles folder. The check is case-sensitive, so a
             ' .TXT file is not listed.
-            If f.EndsWith(".txt") Then ProfileList.Items.Add(f.Remove(0, d.Length))
+            If f.EndsWith(".txt") Then ProfileList.Items.Add(Path.GetFileName(f))
         Next f
         ' This keeps a selection in place so Load and Save always have a profile name.
         ProfileList.SelectedIndex = 0
