@@ -18,8 +18,9 @@ Public Class IniFile
         If Not File.Exists(fileName) Then Return def
         Dim inSection As Boolean = False
         For Each line As String In File.ReadAllLines(fileName)
-            If SectionOf(line) IsNot Nothing Then
-                inSection = String.Equals(SectionOf(line), section, StringComparison.OrdinalIgnoreCase)
+            Dim name As String = SectionOf(line)
+            If name IsNot Nothing Then
+                inSection = String.Equals(name, section, StringComparison.OrdinalIgnoreCase)
             ElseIf inSection And String.Equals(KeyOf(line), key, StringComparison.OrdinalIgnoreCase) Then
                 Return line.Substring(line.IndexOf("=") + 1).Trim()
             End If
@@ -37,8 +38,9 @@ Public Class IniFile
         Dim inSection As Boolean = False
         Dim insertAt As Integer = -1
         For i As Integer = 0 To lines.Count - 1
-            If SectionOf(lines(i)) IsNot Nothing Then
-                inSection = String.Equals(SectionOf(lines(i)), section, StringComparison.OrdinalIgnoreCase)
+            Dim name As String = SectionOf(lines(i))
+            If name IsNot Nothing Then
+                inSection = String.Equals(name, section, StringComparison.OrdinalIgnoreCase)
             ElseIf inSection And String.Equals(KeyOf(lines(i)), key, StringComparison.OrdinalIgnoreCase) Then
                 lines(i) = key & "=" & value
                 File.WriteAllLines(fileName, lines.ToArray())
