@@ -1,12 +1,12 @@
 #!/usr/bin/env bash
 # Builds the program and the stand-in soldat.exe, and starts the program under Mono on a scratch
 # copy of the stand-in game folder stubs/soldat, so that runs never change the repository.
-# GAME_DIR names the scratch folder (default /tmp/soldat-game).
+# GAME_DIR names the scratch folder (default src/bin/soldat-game, which git ignores).
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src -v q -nologo
 dotnet build stubs/game -v q -nologo
-game="${GAME_DIR:-/tmp/soldat-game}"
+game="${GAME_DIR:-$PWD/src/bin/soldat-game}"
 settings=src/bin/Debug/net48/loadersettings.ini
 if [ ! -d "$game" ]; then
   cp -r stubs/soldat "$game"

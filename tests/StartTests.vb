@@ -49,21 +49,28 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' Job 3: a typed folder without soldat.exe is refused and the folder dialog comes back; the
-    ''' folder picked there, holding soldat.exe, rebuilds the lists from its mods.
+    ''' Job 3: the folder picked with Browse, or typed, is kept only when it holds soldat.exe, and
+    ''' the lists are rebuilt from its mods; a typed folder without it brings the dialog back.
     ''' </summary>
     <Fact>
-    Sub TypedFolderMustHoldSoldatExe()
+    Sub ChosenFolderMustHoldSoldatExe()
         Dim game As String = CopyGame()
         Dim other As String = CopyGame()
         Directory.Delete(other & "mods/Green", True)
         Ui.Run(Sub()
                    Start(game)
+                   Answer(Click("OK", "Please Select your Soldat Folder"), Pick(other))
+                   Program.ButtonSelect.PerformClick()
+                   Assert.Equal({"Default", "Red"}, Items(Program.AlphaList))
+                   Program.SoldatFolder.Focus()
+                   Program.SoldatFolder.Text = game
+                   Program.ButtonUpdate.Focus()
+                   Assert.Equal(game & "\", Program.SolFolder)
+                   Assert.Equal({"Default", "Green", "Red"}, Items(Program.AlphaList))
                    Program.SoldatFolder.Focus()
                    Program.SoldatFolder.Text = game & "mods"
                    Answer(Click("OK", "Error"), Pick(other))
                    Program.ButtonUpdate.Focus()
-                   Application.DoEvents()
                    Assert.Equal(other.TrimEnd("/"c) & "\", Program.SolFolder)
                    Assert.Equal({"Default", "Red"}, Items(Program.AlphaList))
                End Sub)
