@@ -4,11 +4,6 @@ Imports System.Reflection
 Public Class ApplyTests
     Private ReadOnly game As String = CopyGame()
 
-    ''' <summary>The names of the files directly in a folder of the game.</summary>
-    Private Function Files(ByVal folder As String) As String()
-        Return Directory.GetFiles(game & folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray()
-    End Function
-
     ''' <summary>Clicks an Apply button and says Yes, then OK to the message that it is done.</summary>
     Private Sub Apply(ByVal button As Button)
         Answer(Click("Yes"), Click("OK"))
@@ -22,13 +17,13 @@ Public Class ApplyTests
                    Program.AlphaList.SelectedItem = "Red"
                    Program.BravoList.SelectedItem = "Green"
                    Apply(Program.ButtonApplyGosteks)
-                   Assert.Equal({"stopa.bmp"}, Files("mods/CUSTOM/gostek-gfx"))
-                   Assert.Equal({"klata.bmp"}, Files("mods/CUSTOM/gostek-gfx/ranny"))
+                   Assert.Equal({"stopa.bmp"}, Files(game, "mods/CUSTOM/gostek-gfx"))
+                   Assert.Equal({"klata.bmp"}, Files(game, "mods/CUSTOM/gostek-gfx/ranny"))
                    Assert.Equal(File.ReadAllBytes(game & "mods/Green/gostek-gfx/stopa.bmp"), File.ReadAllBytes(game & "mods/CUSTOM/gostek-gfx/Team2/stopa.bmp"))
                    Program.AlphaList.SelectedItem = "Default"
                    Program.BravoList.SelectedItem = "Default"
                    Apply(Program.ButtonApplyGosteks)
-                   Assert.Empty(Files("mods/CUSTOM/gostek-gfx").Concat(Files("mods/CUSTOM/gostek-gfx/ranny")).Concat(Files("mods/CUSTOM/gostek-gfx/Team2")))
+                   Assert.Empty(Files(game, "mods/CUSTOM/gostek-gfx").Concat(Files(game, "mods/CUSTOM/gostek-gfx/ranny")).Concat(Files(game, "mods/CUSTOM/gostek-gfx/Team2")))
                End Sub)
     End Sub
 
@@ -40,8 +35,8 @@ Public Class ApplyTests
                    Program.TextureList.SelectedItem = "Red"
                    Apply(Program.ButtonTextures)
                    Assert.Equal(File.ReadAllBytes(game & "mods/Red/textures/back.bmp"), File.ReadAllBytes(game & "textures/back.bmp"))
-                   Assert.Equal({"edge.bmp"}, Files("mods/CUSTOM/textures/edges"))
-                   Assert.Equal({"object.bmp"}, Files("mods/CUSTOM/textures/objects"))
+                   Assert.Equal({"edge.bmp"}, Files(game, "mods/CUSTOM/textures/edges"))
+                   Assert.Equal({"object.bmp"}, Files(game, "mods/CUSTOM/textures/objects"))
                    Program.TextureList.SelectedItem = "Default"
                    Apply(Program.ButtonTextures)
                    Assert.Equal(original, File.ReadAllBytes(game & "textures/back.bmp"))
@@ -54,13 +49,13 @@ Public Class ApplyTests
                    Start(game)
                    Program.WeaponList.SelectedItem = "Red"
                    Apply(Program.ButtonWeapons)
-                   Assert.Equal(15, Files("mods/CUSTOM/weapons-gfx").Length)
-                   Assert.Equal({"spark.bmp"}, Files("mods/CUSTOM/sparks-gfx"))
-                   Assert.Equal({"explode1.bmp"}, Files("mods/CUSTOM/sparks-gfx/explosion"))
-                   Assert.Equal({"flame1.bmp"}, Files("mods/CUSTOM/sparks-gfx/flames"))
-                   Assert.Equal({"cursor.bmp"}, Files("mods/CUSTOM/interface-gfx"))
-                   Assert.Equal(14, Files("mods/CUSTOM/interface-gfx/guns").Length)
-                   Assert.Equal({"weaponnames.txt"}, Files("mods/CUSTOM/txt"))
+                   Assert.Equal(15, Files(game, "mods/CUSTOM/weapons-gfx").Length)
+                   Assert.Equal({"spark.bmp"}, Files(game, "mods/CUSTOM/sparks-gfx"))
+                   Assert.Equal({"explode1.bmp"}, Files(game, "mods/CUSTOM/sparks-gfx/explosion"))
+                   Assert.Equal({"flame1.bmp"}, Files(game, "mods/CUSTOM/sparks-gfx/flames"))
+                   Assert.Equal({"cursor.bmp"}, Files(game, "mods/CUSTOM/interface-gfx"))
+                   Assert.Equal(14, Files(game, "mods/CUSTOM/interface-gfx/guns").Length)
+                   Assert.Equal({"weaponnames.txt"}, Files(game, "mods/CUSTOM/txt"))
                    Assert.True(File.Exists(game & "mods/CUSTOM/weapons.ini"))
                    Program.WeaponList.SelectedItem = "Default"
                    Apply(Program.ButtonWeapons)
@@ -76,8 +71,8 @@ Public Class ApplyTests
                    Start(game)
                    Program.SoundList.SelectedItem = "Red"
                    Apply(Program.ButtonSounds)
-                   Assert.Equal({"shot.wav"}, Files("mods/CUSTOM/sfx"))
-                   Assert.Equal({"menu.wav"}, Files("mods/CUSTOM/sfx/modules"))
+                   Assert.Equal({"shot.wav"}, Files(game, "mods/CUSTOM/sfx"))
+                   Assert.Equal({"menu.wav"}, Files(game, "mods/CUSTOM/sfx/modules"))
                End Sub)
     End Sub
 
@@ -91,10 +86,10 @@ Public Class ApplyTests
                    Program.WeaponList.SelectedItem = "Red"
                    Program.SoundList.SelectedItem = "Green"
                    Apply(Program.ButtonApply)
-                   Assert.Equal({"stopa.bmp"}, Files("mods/CUSTOM/gostek-gfx/Team2"))
-                   Assert.Equal({"edge.bmp"}, Files("mods/CUSTOM/textures/edges"))
-                   Assert.Equal(15, Files("mods/CUSTOM/weapons-gfx").Length)
-                   Assert.Equal({"step.wav"}, Files("mods/CUSTOM/sfx"))
+                   Assert.Equal({"stopa.bmp"}, Files(game, "mods/CUSTOM/gostek-gfx/Team2"))
+                   Assert.Equal({"edge.bmp"}, Files(game, "mods/CUSTOM/textures/edges"))
+                   Assert.Equal(15, Files(game, "mods/CUSTOM/weapons-gfx").Length)
+                   Assert.Equal({"step.wav"}, Files(game, "mods/CUSTOM/sfx"))
                End Sub)
     End Sub
 
@@ -109,7 +104,7 @@ Public Class ApplyTests
         Dim target As String = game & "copy"
         Directory.CreateDirectory(target)
         CallForm1("RecursiveCopyFiles", source, target, False, False)
-        Assert.Equal({"spark.bmp"}, Files("copy"))
+        Assert.Equal({"spark.bmp"}, Files(game, "copy"))
         Assert.Empty(Directory.GetDirectories(target))
         File.WriteAllText(target & "/spark.bmp", "kept")
         CallForm1("RecursiveCopyFiles", source, target, False, False)
@@ -121,7 +116,7 @@ Public Class ApplyTests
     <Fact>
     Sub ClearFolderLeavesSubfolders()
         CallForm1("ClearFolder", game & "mods\Red\sfx\")
-        Assert.Empty(Files("mods/Red/sfx"))
-        Assert.Equal({"menu.wav"}, Files("mods/Red/sfx/modules"))
+        Assert.Empty(Files(game, "mods/Red/sfx"))
+        Assert.Equal({"menu.wav"}, Files(game, "mods/Red/sfx/modules"))
     End Sub
 End Class

@@ -38,8 +38,7 @@ Public Class PlayTests
                    Program.ButtonRandom.PerformClick()
                    Assert.Equal("-mod CUSTOM", GameLog())
                    Dim sounds As String = If(Program.SoundList.SelectedItem = "Default", "", Program.SoundList.SelectedItem & "/sfx")
-                   Assert.Equal(Directory.GetFiles(game & "mods/" & sounds, "*.wav").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f),
-                                Directory.GetFiles(game & "mods/CUSTOM/sfx").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+                   Assert.Equal(Files(game, "mods/" & sounds), Files(game, "mods/CUSTOM/sfx"))
                    Assert.Equal(Program.WeaponList.SelectedItem = "Red", File.Exists(game & "mods/CUSTOM/weapons.ini"))
                    Assert.Equal(Program.AlphaList.SelectedItem <> "Default", File.Exists(game & "mods/CUSTOM/gostek-gfx/stopa.bmp"))
                End Sub)

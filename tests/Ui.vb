@@ -125,6 +125,11 @@ Friend Module Ui
         Return game
     End Function
 
+    ''' <summary>The names of the files directly in a folder of the game, in name order.</summary>
+    Function Files(ByVal game As String, ByVal folder As String) As String()
+        Return Directory.GetFiles(game & folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray()
+    End Function
+
     ''' <summary>
     ''' Shows Form1 on the game folder, saved as loadersettings.ini holds it, in the screen's
     ''' top-left corner, where all of it can be read back.
