@@ -58,28 +58,7 @@ Public Class Form1
 
         modFolder = SoldatFolder.Text & "mods\"
         SolFolder = SoldatFolder.Text
-        ' The backup of the game's textures is taken only when BACKUP is missing, so it keeps the
-        ' textures as they were at the first start. "Default" in ApplyTextures copies from it, and
-        ' deleting BACKUP makes the next start snapshot whatever Textures holds then. With
-        ' fRecursive False only files directly in Textures are copied, so BACKUP is not copied
-        ' into itself.
-        If Not Directory.Exists(SolFolder & "textures\BACKUP") Then
-            Directory.CreateDirectory(SolFolder & "textures\BACKUP")
-            RecursiveCopyFiles(SolFolder & "textures\", SolFolder & "textures\BACKUP", False, False)
-        End If
-        ' Every CUSTOM folder is made here because ClearFolder calls Directory.GetFiles, which
-        ' throws for a missing folder. CreateDirectory makes the parents too, so "Team2" exists
-        ' through its "ranny" child, and modFolder exists for PopulateTheLists.
-        If Not Directory.Exists(modFolder & "CUSTOM\gostek-gfx\Team2\ranny") Then Directory.CreateDirectory(modFolder & "CUSTOM\gostek-gfx\Team2\ranny")
-        If Not Directory.Exists(modFolder & "CUSTOM\gostek-gfx\ranny") Then Directory.CreateDirectory(modFolder & "CUSTOM\gostek-gfx\ranny")
-        If Not Directory.Exists(modFolder & "CUSTOM\textures\edges") Then Directory.CreateDirectory(modFolder & "CUSTOM\textures\edges")
-        If Not Directory.Exists(modFolder & "CUSTOM\textures\objects") Then Directory.CreateDirectory(modFolder & "CUSTOM\textures\objects")
-        If Not Directory.Exists(modFolder & "CUSTOM\weapons-gfx") Then Directory.CreateDirectory(modFolder & "CUSTOM\weapons-gfx")
-        If Not Directory.Exists(modFolder & "CUSTOM\sfx\modules") Then Directory.CreateDirectory(modFolder & "CUSTOM\sfx\modules")
-        If Not Directory.Exists(modFolder & "CUSTOM\txt") Then Directory.CreateDirectory(modFolder & "CUSTOM\txt")
-        If Not Directory.Exists(modFolder & "CUSTOM\interface-gfx\guns") Then Directory.CreateDirectory(modFolder & "CUSTOM\interface-gfx\guns")
-        If Not Directory.Exists(modFolder & "CUSTOM\sparks-gfx\explosion") Then Directory.CreateDirectory(modFolder & "CUSTOM\sparks-gfx\explosion")
-        If Not Directory.Exists(modFolder & "CUSTOM\sparks-gfx\flames") Then Directory.CreateDirectory(modFolder & "CUSTOM\sparks-gfx\flames")
+        PrepareGameFolder()
 
         '--------- Populate arrays--------------------
         pics(0, 0) = "\gostek-gfx\ramie.bmp"
@@ -214,6 +193,30 @@ weapon(15, 0) = ""
 
 
     End Sub
+    Private Sub PrepareGameFolder() 'Makes the BACKUP and CUSTOM folders in the game folder that SolFolder and modFolder hold
+        ' The backup of the game's textures is taken only when BACKUP is missing, so it keeps the
+        ' textures as they were at the first start. "Default" in ApplyTextures copies from it, and
+        ' deleting BACKUP makes the next start snapshot whatever Textures holds then. With
+        ' fRecursive False only files directly in Textures are copied, so BACKUP is not copied
+        ' into itself.
+        If Not Directory.Exists(SolFolder & "textures\BACKUP") Then
+            Directory.CreateDirectory(SolFolder & "textures\BACKUP")
+            RecursiveCopyFiles(SolFolder & "textures\", SolFolder & "textures\BACKUP", False, False)
+        End If
+        ' Every CUSTOM folder is made here because ClearFolder calls Directory.GetFiles, which
+        ' throws for a missing folder. CreateDirectory makes the parents too, so "Team2" exists
+        ' through its "ranny" child, and modFolder exists for PopulateTheLists.
+        If Not Directory.Exists(modFolder & "CUSTOM\gostek-gfx\Team2\ranny") Then Directory.CreateDirectory(modFolder & "CUSTOM\gostek-gfx\Team2\ranny")
+        If Not Directory.Exists(modFolder & "CUSTOM\gostek-gfx\ranny") Then Directory.CreateDirectory(modFolder & "CUSTOM\gostek-gfx\ranny")
+        If Not Directory.Exists(modFolder & "CUSTOM\textures\edges") Then Directory.CreateDirectory(modFolder & "CUSTOM\textures\edges")
+        If Not Directory.Exists(modFolder & "CUSTOM\textures\objects") Then Directory.CreateDirectory(modFolder & "CUSTOM\textures\objects")
+        If Not Directory.Exists(modFolder & "CUSTOM\weapons-gfx") Then Directory.CreateDirectory(modFolder & "CUSTOM\weapons-gfx")
+        If Not Directory.Exists(modFolder & "CUSTOM\sfx\modules") Then Directory.CreateDirectory(modFolder & "CUSTOM\sfx\modules")
+        If Not Directory.Exists(modFolder & "CUSTOM\txt") Then Directory.CreateDirectory(modFolder & "CUSTOM\txt")
+        If Not Directory.Exists(modFolder & "CUSTOM\interface-gfx\guns") Then Directory.CreateDirectory(modFolder & "CUSTOM\interface-gfx\guns")
+        If Not Directory.Exists(modFolder & "CUSTOM\sparks-gfx\explosion") Then Directory.CreateDirectory(modFolder & "CUSTOM\sparks-gfx\explosion")
+        If Not Directory.Exists(modFolder & "CUSTOM\sparks-gfx\flames") Then Directory.CreateDirectory(modFolder & "CUSTOM\sparks-gfx\flames")
+    End Sub
     Private Sub ButtonSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSelect.Click 'Select the soldat folder from the Browse button
 
 
@@ -232,6 +235,7 @@ weapon(15, 0) = ""
         Loop
         SolFolder = SoldatFolder.Text
         modFolder = SoldatFolder.Text & "mods\"
+        PrepareGameFolder()
         PopulateTheLists()
 
 
@@ -944,6 +948,7 @@ weapon(15, 0) = ""
         Loop
         SolFolder = SoldatFolder.Text
         modFolder = SoldatFolder.Text & "mods\"
+        PrepareGameFolder()
         PopulateTheLists()
 
         SolFolder = SoldatFolder.Text
