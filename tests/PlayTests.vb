@@ -2,15 +2,6 @@
 Public Class PlayTests
     Private ReadOnly game As String = CopyGame()
 
-    ''' <summary>What the stand-in soldat.exe was started with, once it has written it.</summary>
-    Private Function GameLog() As String
-        For i As Integer = 1 To 100
-            If File.Exists(game & "soldat.log") Then Return File.ReadAllText(game & "soldat.log").Trim()
-            Threading.Thread.Sleep(100)
-        Next
-        Return "soldat.exe was not started"
-    End Function
-
     ''' <summary>
     ''' Job 12: Play offers a changed group for applying, then starts the game on CUSTOM, and says
     ''' so when soldat.exe is missing.
@@ -22,7 +13,7 @@ Public Class PlayTests
                    Program.WeaponList.SelectedItem = "Red"
                    Answer(Click("Yes", "Weapons Settings Changed"))
                    Program.ButtonPlay.PerformClick()
-                   Assert.Equal("-mod CUSTOM", GameLog())
+                   Assert.Equal("-mod CUSTOM", GameLog(game))
                    Assert.True(File.Exists(game & "mods/CUSTOM/weapons.ini"))
                    File.Delete(game & "soldat.exe")
                    Answer(Click("OK", "Soldat.exe not found"))
@@ -36,7 +27,7 @@ Public Class PlayTests
         Ui.Run(Sub()
                    Start(game)
                    Program.ButtonRandom.PerformClick()
-                   Assert.Equal("-mod CUSTOM", GameLog())
+                   Assert.Equal("-mod CUSTOM", GameLog(game))
                    Dim sounds As String = If(Program.SoundList.SelectedItem = "Default", "", Program.SoundList.SelectedItem & "/sfx")
                    Assert.Equal(Files(game, "mods/" & sounds), Files(game, "mods/CUSTOM/sfx"))
                    Assert.Equal(Program.WeaponList.SelectedItem = "Red", File.Exists(game & "mods/CUSTOM/weapons.ini"))
@@ -54,7 +45,7 @@ Public Class PlayTests
                    Assert.Equal({"CUSTOM", "Green", "Red"}, Forms.Form2.ModList.Items.Cast(Of String)().OrderBy(Function(s) s))
                    Forms.Form2.ModList.SelectedItem = "Red"
                    Forms.Form2.ButtonPlay.PerformClick()
-                   Assert.Equal("-mod Red", GameLog())
+                   Assert.Equal("-mod Red", GameLog(game))
                    Forms.Form2.ButtonCancel.PerformClick()
                    Assert.False(Forms.Form2.Visible)
                End Sub)

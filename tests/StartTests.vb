@@ -50,7 +50,8 @@ Public Class StartTests
 
     ''' <summary>
     ''' Job 3: the folder picked with Browse, or typed, is kept only when it holds soldat.exe, and
-    ''' the lists are rebuilt from its mods; a typed folder without it brings the dialog back.
+    ''' the lists are rebuilt from its mods; a typed folder without it brings the dialog back. The
+    ''' folder chosen is prepared, so Apply and Play work on it.
     ''' </summary>
     <Fact>
     Sub ChosenFolderMustHoldSoldatExe()
@@ -73,7 +74,15 @@ Public Class StartTests
                    Program.ButtonUpdate.Focus()
                    Assert.Equal(other.TrimEnd("/"c) & "\", Program.SolFolder)
                    Assert.Equal({"Default", "Red"}, Items(Program.AlphaList))
+                   Program.SoundList.SelectedItem = "Red"
+                   Answer(Click("Yes"), Click("OK"))
+                   Program.ButtonSounds.PerformClick()
+                   Assert.Equal(Files(other, "mods/Red/sfx"), Files(other, "mods/CUSTOM/sfx"))
+                   Answer(Click("Yes", "Weapons Settings Changed"), Click("Yes", "Textures Settings Changed"), Click("Yes", "Gosteks Settings Changed"))
+                   Program.ButtonPlay.PerformClick()
+                   Assert.True(File.Exists(other & "textures/BACKUP/back.bmp"))
                End Sub)
+        Assert.Equal("-mod CUSTOM", GameLog(other))
     End Sub
 
     ''' <summary>

@@ -125,6 +125,15 @@ Friend Module Ui
         Return game
     End Function
 
+    ''' <summary>What the stand-in soldat.exe of the game folder was started with, once it has written it.</summary>
+    Function GameLog(ByVal game As String) As String
+        For i As Integer = 1 To 100
+            If File.Exists(game & "soldat.log") Then Return File.ReadAllText(game & "soldat.log").Trim()
+            Threading.Thread.Sleep(100)
+        Next
+        Return "soldat.exe was not started"
+    End Function
+
     ''' <summary>The names of the files directly in a folder of the game, in name order.</summary>
     Function Files(ByVal game As String, ByVal folder As String) As String()
         Return Directory.GetFiles(game & folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray()
