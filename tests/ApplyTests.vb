@@ -4,12 +4,6 @@ Imports System.Reflection
 Public Class ApplyTests
     Private ReadOnly game As String = CopyGame()
 
-    ''' <summary>Clicks an Apply button and says Yes, then OK to the message that it is done.</summary>
-    Private Sub Apply(ByVal button As Button)
-        Answer(Click("Yes"), Click("OK"))
-        button.PerformClick()
-    End Sub
-
     <Fact>
     Sub ApplyGosteksCopiesAlphaAndBravo()
         Ui.Run(Sub()

@@ -37,8 +37,7 @@ Public Class StartTests
                    Start(game)
                    Program.AlphaList.SelectedItem = "Green"
                    Program.BravoList.SelectedItem = "Red"
-                   Answer(Click("Yes"), Click("OK"))
-                   Program.ButtonApplyGosteks.PerformClick()
+                   Apply(Program.ButtonApplyGosteks)
                End Sub)
         Directory.Delete(game & "mods/Green", True)
         Ui.Run(Sub()
@@ -75,8 +74,7 @@ Public Class StartTests
                    Assert.Equal(other.TrimEnd("/"c) & "\", Program.SolFolder)
                    Assert.Equal({"Default", "Red"}, Items(Program.AlphaList))
                    Program.SoundList.SelectedItem = "Red"
-                   Answer(Click("Yes"), Click("OK"))
-                   Program.ButtonSounds.PerformClick()
+                   Apply(Program.ButtonSounds)
                    Assert.Equal(Files(other, "mods/Red/sfx"), Files(other, "mods/CUSTOM/sfx"))
                    Answer(Click("Yes", "Weapons Settings Changed"), Click("Yes", "Textures Settings Changed"), Click("Yes", "Gosteks Settings Changed"))
                    Program.ButtonPlay.PerformClick()

@@ -57,6 +57,12 @@ Friend Module Ui
                End Sub
     End Function
 
+    ''' <summary>Clicks an Apply button and says Yes, then OK to the message that it is done.</summary>
+    Sub Apply(ByVal button As Button)
+        Answer(Click("Yes"), Click("OK"))
+        button.PerformClick()
+    End Sub
+
     ''' <summary>Answers the folder dialog by choosing this folder.</summary>
     Function Pick(ByVal folder As String) As Action(Of Form)
         Return Sub(dialog)
