@@ -543,6 +543,8 @@ weapon(15, 0) = ""
 
             ' Tidy up.
             gr_dest.Dispose()
+            bm_src.Dispose()
+            attributes.Dispose()
             Return True
         Catch
             Return False
@@ -673,12 +675,20 @@ weapon(15, 0) = ""
                 Dim fm As Graphics
                 fm = BackG.CreateGraphics
                 fm.DrawImage(bm_to, X, Y)
+                fm.Dispose()
+                gr_to.Dispose()
+                bm_to.Dispose()
+                PB.Dispose()
+                gr_from.Dispose()
+                bm_from.Dispose()
             Else 'no rotation needed, draw it normally
                 Dim fm As Graphics
                 fm = BackG.CreateGraphics
                 fm.DrawImage(B, X, Y)
+                fm.Dispose()
             End If
         End If
+        B.Dispose()
     End Sub
 
     Private Sub ApplyTextures() 'Clears the textures directory in the CUSTOM folder and copies the selected Textures into it.
