@@ -294,27 +294,37 @@ weapon(15, 0) = ""
         Next d
         Dim ini As New IniFile(My.Application.Info.DirectoryPath & "\loadersettings.ini") 'Get the last selections from the INI file
 
-        ' A saved pick is restored only when that folder is still listed; otherwise the list keeps
-        ' no selection. Setting SelectedItem fires the list's handler, which redraws and marks the
-        ' group as changed.
+        ' A saved pick is restored only when that folder is still listed; otherwise "Default" is
+        ' picked, so the Apply routines and the sound preview always have a name. Setting the
+        ' selection fires the list's handler, which redraws and marks the group as changed.
         If BravoList.Items.Contains(ini.GetString("Settings", "Bravo", "Default")) Then 'Set the previous lists.
             BravoList.SelectedItem = ini.GetString("Settings", "Bravo", "Default")
+        Else
+            BravoList.SelectedIndex = 0
         End If
 
         If AlphaList.Items.Contains(ini.GetString("Settings", "Alpha", "Default")) Then
             AlphaList.SelectedItem = ini.GetString("Settings", "Alpha", "Default")
+        Else
+            AlphaList.SelectedIndex = 0
         End If
 
         If TextureList.Items.Contains(ini.GetString("Settings", "Textures", "Default")) Then
             TextureList.SelectedItem = ini.GetString("Settings", "Textures", "Default")
+        Else
+            TextureList.SelectedIndex = 0
         End If
 
         If WeaponList.Items.Contains(ini.GetString("Settings", "Weapons", "Default")) Then
             WeaponList.SelectedItem = ini.GetString("Settings", "Weapons", "Default")
+        Else
+            WeaponList.SelectedIndex = 0
         End If
 
         If SoundList.Items.Contains(ini.GetString("Settings", "Sounds", "Default")) Then
             SoundList.SelectedItem = ini.GetString("Settings", "Sounds", "Default")
+        Else
+            SoundList.SelectedIndex = 0
         End If
 
     End Sub

@@ -28,7 +28,7 @@ Public Class StartTests
 
     ''' <summary>
     ''' Job 2: the picks are kept in loadersettings.ini, and the next start restores each pick
-    ''' that is still listed.
+    ''' that is still listed, and picks "Default" for one that is gone, which applies.
     ''' </summary>
     <Fact>
     Sub NextStartRestoresTheListedPicks()
@@ -43,7 +43,9 @@ Public Class StartTests
         Ui.Run(Sub()
                    Program.Show()
                    Assert.Equal("Red", Program.BravoList.SelectedItem)
-                   Assert.Null(Program.AlphaList.SelectedItem)
+                   Assert.Equal("Default", Program.AlphaList.SelectedItem)
+                   Apply(Program.ButtonApplyGosteks)
+                   Assert.Equal(Files(game, "mods/Red/gostek-gfx"), Files(game, "mods/CUSTOM/gostek-gfx/Team2"))
                End Sub)
     End Sub
 
