@@ -87,7 +87,7 @@ Public Class StartTests
 
     ''' <summary>
     ''' Job 4: each list holds "Default" and the mods with that content, without CUSTOM; with the
-    ''' mods folder gone, Update Lists says so.
+    ''' mods folder gone, Update Lists says so, and browsing to the folder makes it again.
     ''' </summary>
     <Fact>
     Sub ListsHoldTheModsWithThatContent()
@@ -100,6 +100,10 @@ Public Class StartTests
                    Directory.Delete(game & "mods", True)
                    Answer(Click("OK", "Mod folder not found"))
                    Program.ButtonUpdate.PerformClick()
+                   Answer(Click("OK", "Please Select your Soldat Folder"), Pick(game))
+                   Program.ButtonSelect.PerformClick()
+                   Assert.Equal({"Default"}, Items(Program.AlphaList))
+                   Apply(Program.ButtonSounds)
                End Sub)
     End Sub
 End Class
