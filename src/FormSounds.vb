@@ -30,7 +30,7 @@ Public Class FormSounds
 
     Private Sub BtnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPlay.Click
 
-        Sound.PlayWaveFile(sfxfolder & SoundList.SelectedItem)
+        If SoundList.SelectedItem IsNot Nothing Then Sound.PlayWaveFile(sfxfolder & SoundList.SelectedItem)
 
     End Sub
 
