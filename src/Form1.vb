@@ -405,9 +405,9 @@ weapon(15, 0) = ""
                 skinG = GetRandomNumber(0, 255)
                 pantsB = GetRandomNumber(0, 255)
                 skinB = GetRandomNumber(0, 255)
-                cr = GetRandomNumber(0, 255)
-                cg = GetRandomNumber(0, 255)
-                cb = GetRandomNumber(0, 255)
+                shirtR = GetRandomNumber(0, 255)
+                shirtG = GetRandomNumber(0, 255)
+                shirtB = GetRandomNumber(0, 255)
             End If
             Dim i As Integer
             Dim scale As Single = 2
@@ -429,7 +429,7 @@ weapon(15, 0) = ""
                         cr = 0
                         cg = 255
                         cb = 255
-                    ElseIf Team = "Custom" And Not CheckBox1.Checked Then
+                    ElseIf Team = "Custom" Then
                         cr = 255 - shirtR
                         cg = 255 - shirtG
                         cb = 255 - shirtB
