@@ -639,8 +639,8 @@ weapon(15, 0) = ""
                 '## rotate by R degrees
                 Dim radians As Single = Single.Parse(CStr(R + total)) * Math.PI / 180.0
                 total += R
-                Dim cos_theta As Single = System.Math.Sin(radians)
-                Dim sin_theta As Single = System.Math.Cos(radians)
+                Dim sin_theta As Single = System.Math.Sin(radians)
+                Dim cos_theta As Single = System.Math.Cos(radians)
                 Dim old_x As Single
                 Dim old_y As Single
                 ' With these two values the corners turn R degrees counter-clockwise as seen on
@@ -648,8 +648,8 @@ weapon(15, 0) = ""
                 For j = 0 To 3
                     old_x = corners(j).X
                     old_y = corners(j).Y
-                    corners(j).X = CInt(old_x * sin_theta + old_y * cos_theta)
-                    corners(j).Y = CInt(-old_x * cos_theta + old_y * sin_theta)
+                    corners(j).X = CInt(old_x * cos_theta + old_y * sin_theta)
+                    corners(j).Y = CInt(-old_x * sin_theta + old_y * cos_theta)
                 Next
                 ' The corners were centred on the origin, so the turned box is symmetric and its
                 ' size is twice the negative minimum. Example: a 10 by 20 image at R = 90 gives
