@@ -610,13 +610,10 @@ weapon(15, 0) = ""
                 Dim bm_from As New Bitmap(CInt(B.Width * scale_factor), CInt(B.Height * scale_factor))
                 Dim gr_from As Graphics = Graphics.FromImage(bm_from)
                 gr_from.DrawImage(B, 0, 0, bm_from.Width + 1, bm_from.Height + 1)
-                Dim total As Integer = 0
-                Dim PB As Bitmap
-                PB = New Bitmap(bm_from)
 
-                Dim w As Single = PB.Width
+                Dim w As Single = bm_from.Width
 
-                Dim h As Single = PB.Height
+                Dim h As Single = bm_from.Height
 
                 Dim corners(3) As Point
                 corners(0) = New Point(0, 0)
@@ -637,8 +634,7 @@ weapon(15, 0) = ""
 
 
                 '## rotate by R degrees
-                Dim radians As Single = Single.Parse(CStr(R + total)) * Math.PI / 180.0
-                total += R
+                Dim radians As Single = R * Math.PI / 180.0
                 Dim sin_theta As Single = System.Math.Sin(radians)
                 Dim cos_theta As Single = System.Math.Cos(radians)
                 Dim old_x As Single
@@ -680,7 +676,7 @@ weapon(15, 0) = ""
 
 
                 'This is where to change your draw line to the ROTATED SIZE
-                gr_to.DrawImage(PB, corners)
+                gr_to.DrawImage(bm_from, corners)
 
                 Dim fm As Graphics
                 fm = BackG.CreateGraphics
@@ -688,7 +684,6 @@ weapon(15, 0) = ""
                 fm.Dispose()
                 gr_to.Dispose()
                 bm_to.Dispose()
-                PB.Dispose()
                 gr_from.Dispose()
                 bm_from.Dispose()
             Else 'no rotation needed, draw it normally
