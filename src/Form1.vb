@@ -435,9 +435,9 @@ weapon(15, 0) = ""
                         cb = 255 - shirtB
                     End If
                 ElseIf pics(i, 4) = "pants" Then 'This pic is the pants
-                    cr = CInt(pantsR)
-                    cg = CInt(pantsG)
-                    cb = CInt(pantsB)
+                    cr = pantsR
+                    cg = pantsG
+                    cb = pantsB
                 ElseIf pics(i, 4) = "skin" Then 'this pic is the skin
                     cr = skinR
                     cg = skinG
