@@ -23,10 +23,10 @@ Public Class Form1
     ''' </summary>
     Dim changed(4) As String 'define an array to hold the flags set if the content has changed
     ''' <summary>
-    ''' Ticks is a Long, and Mod 2147483647 keeps the seed inside Integer range so CInt cannot
-    ''' overflow.
+    ''' Ticks is a Long, and Mod Integer.MaxValue keeps the seed inside Integer range so CInt
+    ''' cannot overflow.
     ''' </summary>
-    Dim objRandom As New Random(CInt(DateTime.Now.Ticks Mod 2147483647L)) 'declare the random function
+    Dim objRandom As New Random(CInt(DateTime.Now.Ticks Mod Integer.MaxValue)) 'declare the random function
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Form2.Visible = False
         FormProfile.Visible = False
